@@ -4,9 +4,11 @@
 Public Class About
 
     Private Sub About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        lbl_Product.Text = My.Application.Info.ProductName
-        lbl_Version.Text = "Version " & My.Application.Info.Version.ToString()
-        lbl_Description.Text = My.Application.Info.Description
+        ' The add-in's own assembly: under Excel's process My.Application.Info may tell of another.
+        Dim info As New ApplicationServices.AssemblyInfo(GetType(About).Assembly)
+        lbl_Product.Text = info.ProductName
+        lbl_Version.Text = "Version " & info.Version.ToString()
+        lbl_Description.Text = info.Description
     End Sub
 
 End Class
