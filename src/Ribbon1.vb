@@ -43,6 +43,8 @@ Partial Public Class Ribbon1
                             bCheck = True
                             pane.DockPosition = 2   '2 - Right
                             pane.Visible = True
+                            xMap = pane.Control
+                            cMap = xMap.GMapControl1
                             Exit For
                         End If
                     Next
@@ -65,9 +67,8 @@ Partial Public Class Ribbon1
                     axMap.Control.Tag = Globals.ThisAddIn.Application.ActiveWorkbook.Name
 
 
-                    ' The other buttons act through cMap and xMap. These are set only when a pane
-                    ' is created, so reusing a pane above leaves them pointing at the last one
-                    ' created.
+                    ' The other buttons act through cMap and xMap, so they point at the pane shown
+                    ' last, as the search above does for a pane that it reuses.
                     cMap = Map.GMapControl1
                     xMap = Map
                     axMap.DockPosition = Microsoft.Office.Core.MsoCTPDockPosition.msoCTPDockPositionRight
@@ -75,7 +76,7 @@ Partial Public Class Ribbon1
 
 
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, "Map", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
         End If
@@ -101,6 +102,7 @@ Partial Public Class Ribbon1
         win.MaximizeBox = False
 
         win.ShowDialog()
+        win.Dispose()
 
     End Sub
 
@@ -109,6 +111,7 @@ Partial Public Class Ribbon1
         'Button Map Provider
         Dim Provider As Provider = New Provider
         Provider.ShowDialog()
+        Provider.Dispose()
 
 
     End Sub
@@ -180,6 +183,8 @@ Partial Public Class Ribbon1
                 ' extension.
                 im.Save(dialog.FileName, System.Drawing.Imaging.ImageFormat.Png)
             End If
+            dialog.Dispose()
+            im.Dispose()
 
         End If
 
@@ -209,6 +214,7 @@ Partial Public Class Ribbon1
 
         Dim About As New About
         About.ShowDialog()
+        About.Dispose()
 
 
     End Sub

@@ -57,6 +57,11 @@ Public Class JobTests
             Assert.Equal("second.csv", panes(1).Control.Tag)
             Assert.Same(panes(1).Control, SharedState.xMap)
             Assert.Same(SharedState.xMap.GMapControl1, SharedState.cMap)
+
+            Find(Of ComboBox)(window, "second.csv").SelectedIndex = 0
+            Click(window, "Map")
+            Assert.Same(panes(0).Control, SharedState.xMap)
+            Assert.Same(SharedState.xMap.GMapControl1, SharedState.cMap)
         End Using
     End Sub
 
