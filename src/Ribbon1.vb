@@ -41,7 +41,7 @@ Partial Public Class Ribbon1
                         ' workbook's name, so each workbook gets its own panel.
                         If pane.Control.Tag = Globals.ThisAddIn.Application.ActiveWorkbook.Name And TypeOf pane.Control Is Map Then
                             bCheck = True
-                            pane.DockPosition = 2   '2 - Right
+                            pane.DockPosition = Microsoft.Office.Core.MsoCTPDockPosition.msoCTPDockPositionRight
                             pane.Visible = True
                             xMap = pane.Control
                             cMap = xMap.GMapControl1
