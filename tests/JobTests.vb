@@ -3,7 +3,7 @@ Imports System.IO
 Imports GMap.NET.MapProviders
 Imports Microsoft.Office.Core
 
-''' <summary>One test a job of JOBS.md, each started from the host's ribbon as a user starts it.</summary>
+''' <summary>One test for each job of the add-in, each started from the host's ribbon as a user starts it.</summary>
 Public Class JobTests
 
     Private Shared Sub AssertNear(expected As PointLatLng, actual As PointLatLng)
